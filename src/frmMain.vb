@@ -308,7 +308,7 @@ Public Class FrmMain
             RdButonl.ForeColor = Color.Red
             Label1.ForeColor = Color.Red
             Me.BackColor = Color.Black
-            CmdGo.Text = ">"
+            If Not IsGO Then CmdGo.Text = ">"
             IsWorking = True
             LblTime.Text = GoodlookingTime()
         Catch ex As Exception
