@@ -27,12 +27,16 @@ Public Class FrmMainTests
         Loop
     End Sub
 
+    Private Sub Press(ByVal Button As Button, ByVal Times As Integer)
+        For i As Integer = 1 To Times
+            Button.PerformClick()
+        Next
+    End Sub
+
     ' Takes the shown phase down to 00:01 with its own arrows.
     Private Sub ShortenShownPhase()
         Form.CmdMinutesDown.PerformClick()
-        For i As Integer = 1 To 59
-            Form.CmdSecondsDown.PerformClick()
-        Next
+        Press(Form.CmdSecondsDown, 59)
     End Sub
 
     <Fact>
@@ -127,9 +131,7 @@ Public Class FrmMainTests
     Public Sub ArrowsChangeTheTimeWithinTheirLimits()
         Form.CmdMinutesUp.PerformClick()
         Assert.Equal("03:00", Shown("LblTime"))
-        For i As Integer = 1 To 60
-            Form.CmdMinutesUp.PerformClick()
-        Next
+        Press(Form.CmdMinutesUp, 60)
         Assert.Equal("60:00", Shown("LblTime"))
 
         Form.cmdRaz.PerformClick()
@@ -138,9 +140,7 @@ Public Class FrmMainTests
         Assert.Equal("01:00", Shown("LblTime"))
         Form.CmdSecondsDown.PerformClick()
         Assert.Equal("00:59", Shown("LblTime"))
-        For i As Integer = 1 To 60
-            Form.CmdSecondsDown.PerformClick()
-        Next
+        Press(Form.CmdSecondsDown, 60)
         Assert.Equal("00:00", Shown("LblTime"))
         Assert.Equal(0, Form.Prog1)
     End Sub
