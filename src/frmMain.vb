@@ -310,6 +310,7 @@ Public Class FrmMain
             Me.BackColor = Color.Black
             If Not IsGO Then CmdGo.Text = ">"
             IsWorking = True
+            SetProg1 = True
             LblTime.Text = GoodlookingTime()
         Catch ex As Exception
             MessageBox.Show("Error : " & ex.Message)
@@ -333,6 +334,7 @@ Public Class FrmMain
             Me.BackColor = Color.White
             ' With IsWorking False, the next zero goes to Work and counts a round.
             IsWorking = False
+            SetProg1 = False
             LblTime.Text = GoodlookingTime()
         Catch ex As Exception
             MessageBox.Show("Error : " & ex.Message)

@@ -87,6 +87,13 @@ Public Class FrmMainTests
         Assert.Equal(Color.Black, Form.BackColor)
         Assert.True(Form.Controls("LblProg").Visible)
         Assert.Equal("||", Form.CmdGo.Text)
+
+        ' Paused in a cool phase that the timer started, the arrows edit the cool length.
+        WaitFor(Function() Shown("LblProg") = "COOL", 3)
+        Form.CmdGo.PerformClick()
+        Form.CmdSecondsUp.PerformClick()
+        Assert.Equal(1, Form.Prog1)
+        Assert.Equal(2, Form.Prog2)
     End Sub
 
     <Fact>
