@@ -12,12 +12,10 @@ Public Class FrmMain
     Private Const Prog1Text As String = "WORK"
     Private Const Prog2Text As String = "COOL"
 
-    Public Prog2 As Integer 'Stop
-    ''' <summary>
-    ''' This value also serves as the number of seconds in a minute for formatting and for the
-    ''' minute buttons, so changing the cool default changes those too.
-    ''' </summary>
+    Public Prog2 As Integer 'Cool
     Private Const Prog2Default As Integer = 60
+
+    Private Const SecondsPerMinute As Integer = 60
 
     Public ActivTime As Integer 'Actual Time
 
@@ -425,32 +423,24 @@ Public Class FrmMain
     End Sub
 
     Public Function GoodlookingTime() As String
-        Dim MinutesNomber As Integer
+        Dim MinutesNumber As Integer
         Dim SecondsNumber As Integer
-        Dim tmp As Double
 
         Try
 
-            tmp = 0
-            MinutesNomber = "00"
-            SecondsNumber = "00"
-
             ' Below one minute the value is all seconds, so 45 shows as "00:45".
-            If ActivTime < Prog2Default Then
-                MinutesNomber = "00"
+            If ActivTime < SecondsPerMinute Then
+                MinutesNumber = 0
                 SecondsNumber = ActivTime
             Else
 
-                tmp = ActivTime
-                MinutesNomber = Int(tmp / 60).ToString
-                ' Only the modulo result is kept. Prog2Default serves as seconds per minute here,
-                ' so 125 seconds gives 2 minutes and 5 seconds, shown as "02:05".
-                SecondsNumber = tmp - (MinutesNomber * Prog2Default)
-                SecondsNumber = ActivTime Mod Prog2Default
+                ' 125 seconds gives 2 minutes and 5 seconds, shown as "02:05".
+                MinutesNumber = ActivTime \ SecondsPerMinute
+                SecondsNumber = ActivTime Mod SecondsPerMinute
 
             End If
 
-            GoodlookingTime = String.Format("{0:00}", MinutesNomber) & ":" & String.Format("{0:00}", SecondsNumber)
+            GoodlookingTime = String.Format("{0:00}", MinutesNumber) & ":" & String.Format("{0:00}", SecondsNumber)
 
         Catch ex As Exception
             MessageBox.Show("Error : " & ex.Message)
@@ -481,7 +471,7 @@ Public Class FrmMain
             ' The limit is checked before adding, so the time can reach 3659 seconds (3599 + 60).
             If ActivTime < 3600 Then 'limit to 1 hour 
 
-                ActivTime += Prog2Default
+                ActivTime += SecondsPerMinute
 
                 ' SetProg1 picks which phase length the edit is stored in. The edit changes the
                 ' shown phase's current time and copies it into that length.
@@ -525,9 +515,9 @@ Public Class FrmMain
         Try
             ' Only steps down while more than a minute remains, so this button leaves at least 1
             ' second (61 - 60 = 1).
-            If ActivTime > Prog2Default Then
+            If ActivTime > SecondsPerMinute Then
 
-                ActivTime -= Prog2Default
+                ActivTime -= SecondsPerMinute
 
                 If SetProg1 Then
                     Prog1 = ActivTime
