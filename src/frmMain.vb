@@ -249,23 +249,19 @@ Public Class FrmMain
 
     Public Sub SizeMe(ByVal MySize As String)
         Dim SzFontLabel As Single
-        Dim sSizeCalculateur As String
-        Dim SzFOntButton As Integer
+        Dim SzFontButton As Integer
 
         Try
             Select Case MySize
                 Case "S"
                     SzFontLabel = 80
-                    sSizeCalculateur = "S"
-                    SzFOntButton = 25
+                    SzFontButton = 25
                 Case "M"
                     SzFontLabel = 150
-                    sSizeCalculateur = "M"
-                    SzFOntButton = 25
+                    SzFontButton = 25
                 Case "L"
                     SzFontLabel = 219
-                    sSizeCalculateur = "L"
-                    SzFOntButton = 25
+                    SzFontButton = 25
             End Select
 
             ' Any other size string leaves the font size at 0, and the Font constructor throws;
@@ -279,10 +275,10 @@ Public Class FrmMain
             LblRound.AutoSize = True
             LblProg.AutoSize = True
 
-            CmDprog1.Font = New Font("Microsoft Sans Serif", SzFOntButton)
-            CmdProg2.Font = New Font("Microsoft Sans Serif", SzFOntButton)
+            CmDprog1.Font = New Font("Microsoft Sans Serif", SzFontButton)
+            CmdProg2.Font = New Font("Microsoft Sans Serif", SzFontButton)
 
-            Centerlabel(sSizeCalculateur)
+            Centerlabel(MySize)
         Catch ex As Exception
             MessageBox.Show("Error : " & ex.Message)
         End Try
